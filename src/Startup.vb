@@ -26,7 +26,7 @@ Public Class Startup
             .Provider = New CookieAuthenticationProvider() With {
                 .OnValidateIdentity = SecurityStampValidator.OnValidateIdentity(Of ApplicationUserManager, ApplicationUser)(
                     validateInterval:=TimeSpan.FromMinutes(30),
-                    regenerateIdentityCallback:=Function(manager, user) user.GenerateUserIdentityAsync(manager))
+                    regenerateIdentity:=Function(manager, user) user.GenerateUserIdentityAsync(manager))
             }
         })
 

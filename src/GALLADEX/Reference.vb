@@ -143,4 +143,158 @@ Namespace GALLADEX
         End Sub
     End Class
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+    Public Class EliminarCSRequestBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public Tabla As String
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=1)>  _
+        Public Id As String
+        
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+    Public Class DesencriptarCSRequestBody
+        
+        <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
+        Public textoEncrip As String
+        
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Partial Public Class InsertarCSRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="InsertarCS", [Namespace]:="https://www.crud-service.example/CrudCSE", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+        Public Body As TalriVex.GALLADEX.InsertarCSRequestBody
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Partial Public Class InsertarCSResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="InsertarCSResponse", [Namespace]:="https://www.crud-service.example/CrudCSE", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+        Public Body As TalriVex.GALLADEX.InsertarCSResponseBody
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Partial Public Class ModificarCSRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="ModificarCS", [Namespace]:="https://www.crud-service.example/CrudCSE", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+        Public Body As TalriVex.GALLADEX.ModificarCSRequestBody
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Partial Public Class ModificarCSResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="ModificarCSResponse", [Namespace]:="https://www.crud-service.example/CrudCSE", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+        Public Body As TalriVex.GALLADEX.ModificarCSResponseBody
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Partial Public Class EliminarCSRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="EliminarCS", [Namespace]:="https://www.crud-service.example/CrudCSE", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+        Public Body As TalriVex.GALLADEX.EliminarCSRequestBody
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Partial Public Class EliminarCSResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="EliminarCSResponse", [Namespace]:="https://www.crud-service.example/CrudCSE", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+        Public Body As TalriVex.GALLADEX.EliminarCSResponseBody
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Partial Public Class DesencriptarCSRequest
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="DesencriptarCS", [Namespace]:="https://www.crud-service.example/CrudCSE", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+        Public Body As TalriVex.GALLADEX.DesencriptarCSRequestBody
+    End Class
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Partial Public Class DesencriptarCSResponse
+        
+        <System.ServiceModel.MessageBodyMemberAttribute(Name:="DesencriptarCSResponse", [Namespace]:="https://www.crud-service.example/CrudCSE", Order:=0),  _
+         System.Xml.Serialization.XmlElementAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
+        Public Body As TalriVex.GALLADEX.DesencriptarCSResponseBody
+    End Class
+    
+    ''' <summary>
+    ''' Contract of the CrudCSE service. Each operation uses the XmlSerializer, which reads and writes
+    ''' the bodies above and below in the service namespace.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ServiceModel.ServiceContractAttribute([Namespace]:="https://www.crud-service.example/CrudCSE", ConfigurationName:="GALLADEX.CrudCSESoap")>  _
+    Public Interface CrudCSESoap
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="https://www.crud-service.example/CrudCSE/InsertarCS", ReplyAction:="*"),  _
+         System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults:=true)>  _
+        Function InsertarCS(ByVal request As TalriVex.GALLADEX.InsertarCSRequest) As TalriVex.GALLADEX.InsertarCSResponse
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="https://www.crud-service.example/CrudCSE/InsertarCS", ReplyAction:="*"),  _
+         System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults:=true)>  _
+        Function InsertarCSAsync(ByVal request As TalriVex.GALLADEX.InsertarCSRequest) As System.Threading.Tasks.Task(Of TalriVex.GALLADEX.InsertarCSResponse)
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="https://www.crud-service.example/CrudCSE/ModificarCS", ReplyAction:="*"),  _
+         System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults:=true)>  _
+        Function ModificarCS(ByVal request As TalriVex.GALLADEX.ModificarCSRequest) As TalriVex.GALLADEX.ModificarCSResponse
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="https://www.crud-service.example/CrudCSE/ModificarCS", ReplyAction:="*"),  _
+         System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults:=true)>  _
+        Function ModificarCSAsync(ByVal request As TalriVex.GALLADEX.ModificarCSRequest) As System.Threading.Tasks.Task(Of TalriVex.GALLADEX.ModificarCSResponse)
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="https://www.crud-service.example/CrudCSE/EliminarCS", ReplyAction:="*"),  _
+         System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults:=true)>  _
+        Function EliminarCS(ByVal request As TalriVex.GALLADEX.EliminarCSRequest) As TalriVex.GALLADEX.EliminarCSResponse
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="https://www.crud-service.example/CrudCSE/EliminarCS", ReplyAction:="*"),  _
+         System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults:=true)>  _
+        Function EliminarCSAsync(ByVal request As TalriVex.GALLADEX.EliminarCSRequest) As System.Threading.Tasks.Task(Of TalriVex.GALLADEX.EliminarCSResponse)
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="https://www.crud-service.example/CrudCSE/DesencriptarCS", ReplyAction:="*"),  _
+         System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults:=true)>  _
+        Function DesencriptarCS(ByVal request As TalriVex.GALLADEX.DesencriptarCSRequest) As TalriVex.GALLADEX.DesencriptarCSResponse
+        
+        <System.ServiceModel.OperationContractAttribute(Action:="https://www.crud-service.example/CrudCSE/DesencriptarCS", ReplyAction:="*"),  _
+         System.ServiceModel.XmlSerializerFormatAttribute(SupportFaults:=true)>  _
+        Function DesencriptarCSAsync(ByVal request As TalriVex.GALLADEX.DesencriptarCSRequest) As System.Threading.Tasks.Task(Of TalriVex.GALLADEX.DesencriptarCSResponse)
+    End Interface
+    
 End Namespace
