@@ -48,7 +48,7 @@ Namespace GALLADEX
      System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="GALLADEX")>  _
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="https://www.crud-service.example/CrudCSE")>  _
     Partial Public Class DesencriptarCSResponseBody
         
         ''' <summary>

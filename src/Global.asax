@@ -1,0 +1,1 @@
+<%@ Application Codebehind="Global.asax.vb" Inherits="TalriVex.Global_asax" Language="VB" %>
