@@ -42,13 +42,13 @@ Public Class Alumnos
     Protected Sub GV_alumnos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles GV_alumnos.SelectedIndexChanged
         ' Cell indexes follow the grid column order. Cells 3 to 6 hold encrypted text, and each
         ' one costs a service call.
-        txt_mat.Text = GV_alumnos.SelectedRow.Cells(1).Text
-        txt_nom.Text = GV_alumnos.SelectedRow.Cells(2).Text
+        txt_mat.Text = Server.HtmlDecode(GV_alumnos.SelectedRow.Cells(1).Text.Replace("&nbsp;", ""))
+        txt_nom.Text = Server.HtmlDecode(GV_alumnos.SelectedRow.Cells(2).Text.Replace("&nbsp;", ""))
         txt_ap.Text = GALLADEX.DesencriptarCS(GV_alumnos.SelectedRow.Cells(3).Text)
         txt_am.Text = GALLADEX.DesencriptarCS(GV_alumnos.SelectedRow.Cells(4).Text)
         txt_rfc.Text = GALLADEX.DesencriptarCS(GV_alumnos.SelectedRow.Cells(5).Text)
         txt_curp.Text = GALLADEX.DesencriptarCS(GV_alumnos.SelectedRow.Cells(6).Text)
-        txt_sex.Text = GV_alumnos.SelectedRow.Cells(7).Text
+        txt_sex.Text = Server.HtmlDecode(GV_alumnos.SelectedRow.Cells(7).Text.Replace("&nbsp;", ""))
 
 
     End Sub

@@ -40,14 +40,15 @@ Public Class Directivos
 
     Protected Sub GV_directivos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles GV_directivos.SelectedIndexChanged
         ' Cell indexes 1 to 7 must follow the grid's column order. Cells 3 to 6 hold ciphertext
-        ' that the service decrypts, while cells 1, 2 and 7 are copied as shown.
-        txt_no.Text = GV_directivos.SelectedRow.Cells(1).Text
-        txt_nom.Text = GV_directivos.SelectedRow.Cells(2).Text
+        ' that the service decrypts, while cells 1, 2 and 7 are decoded from the grid's HTML,
+        ' where an empty cell shows &nbsp;.
+        txt_no.Text = Server.HtmlDecode(GV_directivos.SelectedRow.Cells(1).Text.Replace("&nbsp;", ""))
+        txt_nom.Text = Server.HtmlDecode(GV_directivos.SelectedRow.Cells(2).Text.Replace("&nbsp;", ""))
         txt_ap.Text = GALLADEX.DesencriptarCS(GV_directivos.SelectedRow.Cells(3).Text)
         txt_am.Text = GALLADEX.DesencriptarCS(GV_directivos.SelectedRow.Cells(4).Text)
         txt_rfc.Text = GALLADEX.DesencriptarCS(GV_directivos.SelectedRow.Cells(5).Text)
         txt_curp.Text = GALLADEX.DesencriptarCS(GV_directivos.SelectedRow.Cells(6).Text)
-        txt_sex.Text = GV_directivos.SelectedRow.Cells(7).Text
+        txt_sex.Text = Server.HtmlDecode(GV_directivos.SelectedRow.Cells(7).Text.Replace("&nbsp;", ""))
     End Sub
     Sub Limpiar()
         txt_no.Text = ""

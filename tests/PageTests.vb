@@ -48,17 +48,18 @@ Public Class PageTests
     <Theory>
     <InlineData("Alumnos", "txt_mat")>
     <InlineData("Directivos", "txt_no")>
-    Public Sub ModificarChangesTheRecordAndEliminarRemovesIt(nombrePagina As String, clave As String)
+    Public Sub ModificarChangesTheRecordAndKeepsItsOtherFieldsAndEliminarRemovesIt(nombrePagina As String, clave As String)
         Dim pagina As New Formulario(nombrePagina)
         Dim grid = "GV_" & nombrePagina.ToLower()
         Dim id = NuevaClave()
-        pagina.Enviar(Alta(clave, id, "Eva", "Soto"))
+        pagina.Enviar(Alta(clave, id, "Inés", "Soto").Concat({"txt_sex", ""}).ToArray())
         Seleccionar(pagina, grid, id)
-        pagina.Enviar("txt_nom", "Eva Maria", "txt_ap", "Soto Vega", "Bt_modificar", "Modificar")
+        pagina.Enviar("txt_ap", "Soto Vega", "Bt_modificar", "Modificar")
 
-        Assert.Equal("Eva Maria", pagina.Filas().Single(Function(celdas) celdas(1) = id)(2))
+        Assert.Equal("Inés", pagina.Filas().Single(Function(celdas) celdas(1) = id)(2))
         Seleccionar(pagina, grid, id)
-        Assert.Equal("Soto Vega", pagina.Valores()("txt_ap"))
+        Dim valores = pagina.Valores()
+        Assert.Equal({"Inés", "Soto Vega", ""}, {valores("txt_nom"), valores("txt_ap"), valores("txt_sex")})
 
         pagina.Enviar("Bt_eliminar", "Eliminar")
         Assert.DoesNotContain(pagina.Filas(), Function(celdas) celdas(1) = id)
