@@ -16,6 +16,10 @@ Public Class Alumnos
         SqlDataSourceAlumnosEdoMunLoc.DataBind()
     End Sub
 
+    Protected Sub Page_Unload(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Unload
+        If GALLADEX.State = System.ServiceModel.CommunicationState.Faulted Then GALLADEX.Abort() Else GALLADEX.Close()
+    End Sub
+
     Protected Sub Bt_agregar_Click(sender As Object, e As EventArgs) Handles Bt_agregar.Click
         ' Integer.Parse throws when a drop-down has no selected value, and then the service is
         ' never called.

@@ -12,6 +12,9 @@ Public Class Directivos
         GV_directivos.DataBind()
         SqlDataSourceDirectivosEdoMunLoc.DataBind()
     End Sub
+    Protected Sub Page_Unload(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Unload
+        If GALLADEX.State = System.ServiceModel.CommunicationState.Faulted Then GALLADEX.Abort() Else GALLADEX.Close()
+    End Sub
 
     Protected Sub Bt_agregar_Click(sender As Object, e As EventArgs) Handles Bt_agregar.Click
         ' Integer.Parse throws if a list has no selected value, which stops the handler before the
